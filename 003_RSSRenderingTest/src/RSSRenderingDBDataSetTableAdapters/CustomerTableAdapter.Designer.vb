@@ -184,7 +184,7 @@ Namespace RSSRenderingDBDataSetTableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitConnection()
             Me._connection = New Global.System.Data.SqlClient.SqlConnection
-            Me._connection.ConnectionString = Global.RSSRenderingTest.My.MySettings.Default.RSSRenderingDBConnectionString
+            Me._connection.ConnectionString = Global.RSSRenderingTest.Settings.Default.RSSRenderingDBConnectionString
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
