@@ -138,28 +138,14 @@ Public Class SqlEngine
         Select Case baseType
             Case "INT", "INTEGER"
                 rc.TypeId = TypIntN : rc.MaxLen = 4
-            Case "BIGINT"
-                rc.TypeId = TypIntN : rc.MaxLen = 8
-            Case "SMALLINT"
-                rc.TypeId = TypIntN : rc.MaxLen = 2
-            Case "TINYINT"
-                rc.TypeId = TypIntN : rc.MaxLen = 1
-            Case "BIT"
-                rc.TypeId = TypBitN : rc.MaxLen = 1
-            Case "FLOAT", "REAL", "DECIMAL", "NUMERIC", "MONEY", "SMALLMONEY"
-                rc.TypeId = TypFltN : rc.MaxLen = 8
-            Case "DATETIME", "SMALLDATETIME", "DATE", "DATETIME2"
+            Case "DATETIME"
                 rc.TypeId = TypDateTimN : rc.MaxLen = 8
-            Case "NVARCHAR", "NTEXT"
-                rc.TypeId = TypNVarChar : rc.MaxLen = If(len > 0, Math.Min(len, 4000) * 2, 8000)
-            Case "NCHAR"
-                rc.TypeId = TypNChar : rc.MaxLen = If(len > 0, Math.Min(len, 4000) * 2, 2)
-            Case "VARCHAR", "TEXT"
-                rc.TypeId = TypBigVarChar : rc.MaxLen = If(len > 0, Math.Min(len, 8000), 8000)
+            Case "VARCHAR"
+                rc.TypeId = TypBigVarChar : rc.MaxLen = If(len > 0, len, 8000)
             Case "CHAR"
-                rc.TypeId = TypBigChar : rc.MaxLen = If(len > 0, Math.Min(len, 8000), 1)
+                rc.TypeId = TypBigChar : rc.MaxLen = If(len > 0, len, 1)
             Case Else
-                rc.TypeId = TypNVarChar : rc.MaxLen = 8000
+                rc.TypeId = TypNVarChar : rc.MaxLen = If(len > 0, len * 2, 8000)
         End Select
         If isMax AndAlso (rc.TypeId = TypNVarChar OrElse rc.TypeId = TypBigVarChar) Then rc.MaxLen = &HFFFF
         Return rc
@@ -170,17 +156,8 @@ Public Class SqlEngine
         For Each row In rows
             Dim v = row(ordinal)
             If v Is Nothing OrElse TypeOf v Is DBNull Then Continue For
-            If TypeOf v Is Long Then
-                Dim big = rows.Any(Function(r) TypeOf r(ordinal) Is Long AndAlso (CLng(r(ordinal)) > Integer.MaxValue OrElse CLng(r(ordinal)) < Integer.MinValue))
-                Return New ResultColumn With {.Name = name, .TypeId = TypIntN, .MaxLen = If(big, 8, 4)}
-            ElseIf TypeOf v Is Double Then
-                Return New ResultColumn With {.Name = name, .TypeId = TypFltN, .MaxLen = 8}
-            ElseIf TypeOf v Is Byte() Then
-                Return New ResultColumn With {.Name = name, .TypeId = TypBigVarBin, .MaxLen = 8000}
-            Else
-                Dim longText = rows.Any(Function(r) TypeOf r(ordinal) Is String AndAlso CStr(r(ordinal)).Length > 4000)
-                Return New ResultColumn With {.Name = name, .TypeId = TypNVarChar, .MaxLen = If(longText, &HFFFF, 8000)}
-            End If
+            If TypeOf v Is Long Then Return New ResultColumn With {.Name = name, .TypeId = TypIntN, .MaxLen = 4}
+            Return New ResultColumn With {.Name = name, .TypeId = TypNVarChar, .MaxLen = 8000}
         Next
         Return New ResultColumn With {.Name = name, .TypeId = TypIntN, .MaxLen = 4}
     End Function

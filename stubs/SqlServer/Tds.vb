@@ -33,38 +33,13 @@ Public Module TdsConst
     Public Const CmdUpdate As UShort = &HC5
 
     ' Data types (TYPE_INFO ids).
-    Public Const TypInt1 As Byte = &H30
-    Public Const TypBit As Byte = &H32
-    Public Const TypInt2 As Byte = &H34
     Public Const TypInt4 As Byte = &H38
-    Public Const TypDateTim4 As Byte = &H3A
-    Public Const TypFlt4 As Byte = &H3B
-    Public Const TypMoney As Byte = &H3C
     Public Const TypDateTime As Byte = &H3D
-    Public Const TypFlt8 As Byte = &H3E
-    Public Const TypMoney4 As Byte = &H7A
-    Public Const TypInt8 As Byte = &H7F
-    Public Const TypGuid As Byte = &H24
     Public Const TypIntN As Byte = &H26
-    Public Const TypBitN As Byte = &H68
-    Public Const TypDecimalN As Byte = &H6A
-    Public Const TypNumericN As Byte = &H6C
-    Public Const TypFltN As Byte = &H6D
-    Public Const TypMoneyN As Byte = &H6E
     Public Const TypDateTimN As Byte = &H6F
-    Public Const TypDateN As Byte = &H28
-    Public Const TypTimeN As Byte = &H29
-    Public Const TypDateTime2N As Byte = &H2A
-    Public Const TypDateTimeOffsetN As Byte = &H2B
-    Public Const TypBigVarBin As Byte = &HA5
     Public Const TypBigVarChar As Byte = &HA7
-    Public Const TypBigBinary As Byte = &HAD
     Public Const TypBigChar As Byte = &HAF
     Public Const TypNVarChar As Byte = &HE7
-    Public Const TypNChar As Byte = &HEF
-    Public Const TypText As Byte = &H23
-    Public Const TypNText As Byte = &H63
-    Public Const TypImage As Byte = &H22
 
     ''' <summary>SQL_Latin1_General_CP1_CI_AS (LCID 1033, sort id 52, code page 1252).</summary>
     Public ReadOnly DefaultCollation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
@@ -248,10 +223,6 @@ Public Class TdsWriter
         Return _buf.ToArray()
     End Function
 
-    Public Sub Clear()
-        _buf.SetLength(0)
-    End Sub
-
     ''' <summary>Sends everything buffered as one message of the given packet type.</summary>
     Public Sub Send(stream As Stream, Optional packetType As Byte = PktReply)
         Dim data = _buf.ToArray()
@@ -324,18 +295,6 @@ Public Class TdsBodyReader
     Public Function ReadInt32() As Integer
         Dim v = BitConverter.ToInt32(_data, Position)
         Position += 4
-        Return v
-    End Function
-
-    Public Function ReadUInt32() As UInteger
-        Dim v = BitConverter.ToUInt32(_data, Position)
-        Position += 4
-        Return v
-    End Function
-
-    Public Function ReadInt64() As Long
-        Dim v = BitConverter.ToInt64(_data, Position)
-        Position += 8
         Return v
     End Function
 

@@ -233,13 +233,11 @@ Public Class TdsSession
             End If
             _out.WriteByte(c.TypeId)
             Select Case c.TypeId
-                Case TypIntN, TypBitN, TypFltN, TypDateTimN
+                Case TypIntN, TypDateTimN
                     _out.WriteByte(CByte(c.MaxLen))
-                Case TypNVarChar, TypNChar, TypBigVarChar, TypBigChar
+                Case Else
                     _out.WriteUInt16(c.MaxLen)
                     _out.WriteBytes(DefaultCollation)
-                Case TypBigVarBin
-                    _out.WriteUInt16(c.MaxLen)
             End Select
             _out.WriteBVarChar(c.Name)
         Next
@@ -251,110 +249,57 @@ Public Class TdsSession
         Next
     End Sub
 
-    ''' <summary>Fixed-length TDS type used for a NOT NULL int/bit/float/datetime column, else 0.</summary>
+    ''' <summary>Fixed-length TDS type used for a NOT NULL int/datetime column, else 0.</summary>
     Private Shared Function FixedTypeOf(c As ResultColumn) As Byte
         If c.Nullable Then Return 0
-        Select Case c.TypeId
-            Case TypIntN
-                Select Case c.MaxLen
-                    Case 1 : Return TypInt1
-                    Case 2 : Return TypInt2
-                    Case 4 : Return TypInt4
-                    Case Else : Return TypInt8
-                End Select
-            Case TypBitN : Return TypBit
-            Case TypFltN : Return TypFlt8
-            Case TypDateTimN : Return TypDateTime
-        End Select
+        If c.TypeId = TypIntN Then Return TypInt4
+        If c.TypeId = TypDateTimN Then Return TypDateTime
         Return 0
     End Function
 
+    ''' <summary>Writes one value; NOT NULL int/datetime columns go out fixed-size (a NULL as zero).</summary>
     Private Sub WriteValue(c As ResultColumn, v As Object)
         Dim isNull = v Is Nothing OrElse TypeOf v Is DBNull
-        If FixedTypeOf(c) <> 0 Then
-            ' fixed type: no length byte; a NULL cannot be sent, so write a zero value
-            Select Case c.TypeId
-                Case TypIntN
-                    Dim n As Long = 0
-                    If Not isNull Then TryToLong(v, n)
-                    Select Case c.MaxLen
-                        Case 1 : _out.WriteByte(CByte(n And &HFF))
-                        Case 2 : _out.WriteUInt16(CInt(n And &HFFFF))
-                        Case 4 : _out.WriteInt32(CInt(Math.Max(Integer.MinValue, Math.Min(Integer.MaxValue, n))))
-                        Case Else : _out.WriteInt64(n)
-                    End Select
-                Case TypBitN
-                    Dim n As Long = 0
-                    If Not isNull Then TryToLong(v, n)
-                    _out.WriteByte(CByte(If(n <> 0, 1, 0)))
-                Case TypFltN
-                    Dim d As Double = 0
-                    If Not isNull Then Double.TryParse(Convert.ToString(v, CultureInfo.InvariantCulture), NumberStyles.Float, CultureInfo.InvariantCulture, d)
-                    _out.WriteBytes(BitConverter.GetBytes(d))
-                Case TypDateTimN
-                    Dim dt As DateTime = BaseDate
-                    If Not isNull Then TryToDateTime(v, dt)
-                    Dim days As Integer, ticks As UInteger
-                    DateTimeToTds(dt, days, ticks)
-                    _out.WriteInt32(days)
-                    _out.WriteUInt32(ticks)
-            End Select
-            Return
-        End If
+        Dim fixed = FixedTypeOf(c) <> 0
         Select Case c.TypeId
             Case TypIntN
-                Dim n As Long
-                If isNull OrElse Not TryToLong(v, n) Then
-                    _out.WriteByte(0)
-                    Return
+                Dim n As Long = 0
+                Dim known = Not isNull AndAlso TryToLong(v, n)
+                If Not fixed Then
+                    If Not known Then
+                        _out.WriteByte(0)
+                        Return
+                    End If
+                    _out.WriteByte(4)
                 End If
-                _out.WriteByte(CByte(c.MaxLen))
-                Select Case c.MaxLen
-                    Case 1 : _out.WriteByte(CByte(n And &HFF))
-                    Case 2 : _out.WriteUInt16(CInt(n And &HFFFF))
-                    Case 4 : _out.WriteInt32(CInt(Math.Max(Integer.MinValue, Math.Min(Integer.MaxValue, n))))
-                    Case Else : _out.WriteInt64(n)
-                End Select
-            Case TypBitN
-                Dim n As Long
-                If isNull OrElse Not TryToLong(v, n) Then
-                    _out.WriteByte(0)
-                    Return
-                End If
-                _out.WriteByte(1)
-                _out.WriteByte(CByte(If(n <> 0, 1, 0)))
-            Case TypFltN
-                Dim d As Double
-                If isNull OrElse Not Double.TryParse(Convert.ToString(v, CultureInfo.InvariantCulture), NumberStyles.Float, CultureInfo.InvariantCulture, d) Then
-                    _out.WriteByte(0)
-                    Return
-                End If
-                _out.WriteByte(8)
-                _out.WriteBytes(BitConverter.GetBytes(d))
+                _out.WriteInt32(CInt(Math.Max(Integer.MinValue, Math.Min(Integer.MaxValue, n))))
             Case TypDateTimN
-                Dim dt As DateTime
-                If isNull OrElse Not TryToDateTime(v, dt) Then
-                    _out.WriteByte(0)
-                    Return
+                Dim dt As DateTime = BaseDate
+                Dim known = Not isNull AndAlso TryToDateTime(v, dt)
+                If Not fixed Then
+                    If Not known Then
+                        _out.WriteByte(0)
+                        Return
+                    End If
+                    _out.WriteByte(8)
                 End If
                 Dim days As Integer, ticks As UInteger
                 DateTimeToTds(dt, days, ticks)
-                _out.WriteByte(8)
                 _out.WriteInt32(days)
                 _out.WriteUInt32(ticks)
-            Case TypNVarChar, TypBigVarChar
+            Case Else ' NVARCHAR, VARCHAR, CHAR
+                Dim unicode = c.TypeId = TypNVarChar
                 If c.MaxLen = &HFFFF Then
                     ' (n)varchar(max): PLP value in one chunk
                     If isNull Then
                         _out.WriteInt64(-1)
                         Return
                     End If
-                    Dim s = ValueToString(v)
-                    Dim b = If(c.TypeId = TypNVarChar, Encoding.Unicode.GetBytes(s), Ansi.GetBytes(s))
-                    _out.WriteInt64(b.Length)
-                    If b.Length > 0 Then
-                        _out.WriteInt32(b.Length)
-                        _out.WriteBytes(b)
+                    Dim plp = If(unicode, Encoding.Unicode.GetBytes(ValueToString(v)), Ansi.GetBytes(ValueToString(v)))
+                    _out.WriteInt64(plp.Length)
+                    If plp.Length > 0 Then
+                        _out.WriteInt32(plp.Length)
+                        _out.WriteBytes(plp)
                     End If
                     _out.WriteInt32(0)
                     Return
@@ -363,44 +308,7 @@ Public Class TdsSession
                     _out.WriteUInt16(&HFFFF)
                     Return
                 End If
-                If c.TypeId = TypBigVarChar Then
-                    Dim ab = Ansi.GetBytes(ValueToString(v))
-                    If ab.Length > c.MaxLen Then Array.Resize(ab, c.MaxLen)
-                    _out.WriteUInt16(ab.Length)
-                    _out.WriteBytes(ab)
-                    Return
-                End If
-                Dim s2 = ValueToString(v)
-                If s2.Length * 2 > c.MaxLen Then s2 = s2.Substring(0, c.MaxLen \ 2)
-                Dim b2 = Encoding.Unicode.GetBytes(s2)
-                _out.WriteUInt16(b2.Length)
-                _out.WriteBytes(b2)
-            Case TypNChar
-                If isNull Then
-                    _out.WriteUInt16(&HFFFF)
-                    Return
-                End If
-                Dim s = ValueToString(v)
-                If s.Length * 2 > c.MaxLen Then s = s.Substring(0, c.MaxLen \ 2)
-                Dim b = Encoding.Unicode.GetBytes(s)
-                _out.WriteUInt16(b.Length)
-                _out.WriteBytes(b)
-            Case TypBigChar
-                If isNull Then
-                    _out.WriteUInt16(&HFFFF)
-                    Return
-                End If
-                Dim b = Ansi.GetBytes(ValueToString(v))
-                If b.Length > c.MaxLen Then Array.Resize(b, c.MaxLen)
-                _out.WriteUInt16(b.Length)
-                _out.WriteBytes(b)
-            Case TypBigVarBin
-                If isNull Then
-                    _out.WriteUInt16(&HFFFF)
-                    Return
-                End If
-                Dim b = TryCast(v, Byte())
-                If b Is Nothing Then b = Encoding.UTF8.GetBytes(ValueToString(v))
+                Dim b = If(unicode, Encoding.Unicode.GetBytes(ValueToString(v)), Ansi.GetBytes(ValueToString(v)))
                 If b.Length > c.MaxLen Then Array.Resize(b, c.MaxLen)
                 _out.WriteUInt16(b.Length)
                 _out.WriteBytes(b)
@@ -408,17 +316,12 @@ Public Class TdsSession
     End Sub
 
     Private Shared Function ValueToString(v As Object) As String
-        If TypeOf v Is Byte() Then Return Encoding.UTF8.GetString(DirectCast(v, Byte()))
         Return Convert.ToString(v, CultureInfo.InvariantCulture)
     End Function
 
     Private Shared Function TryToLong(v As Object, ByRef n As Long) As Boolean
         If TypeOf v Is Long Then
             n = CLng(v)
-            Return True
-        End If
-        If TypeOf v Is Double Then
-            n = CLng(Math.Truncate(CDbl(v)))
             Return True
         End If
         Return Long.TryParse(ValueToString(v), NumberStyles.Integer, CultureInfo.InvariantCulture, n)
@@ -499,81 +402,16 @@ Public Class TdsSession
     Private Shared Function ReadTypedValue(r As TdsBodyReader) As Object
         Dim type = r.ReadByte()
         Select Case type
-            Case TypInt1 : Return CLng(r.ReadByte())
-            Case TypBit : Return CLng(r.ReadByte())
-            Case TypInt2 : Return CLng(BitConverter.ToInt16(r.ReadBytes(2), 0))
-            Case TypInt4 : Return CLng(r.ReadInt32())
-            Case TypInt8 : Return r.ReadInt64()
-            Case TypFlt8 : Return BitConverter.Int64BitsToDouble(r.ReadInt64())
-            Case TypDateTime
-                Dim days = r.ReadInt32()
-                Return FormatDateTime(DateTimeFromTds(days, r.ReadUInt32()))
-            Case TypIntN, TypBitN, TypFltN, TypMoneyN, TypDateTimN, TypGuid
-                Dim maxLen = r.ReadByte()
-                Dim len = r.ReadByte()
-                If len = 0 Then Return Nothing
-                Dim b = r.ReadBytes(len)
-                Select Case type
-                    Case TypIntN
-                        Select Case len
-                            Case 1 : Return CLng(b(0))
-                            Case 2 : Return CLng(BitConverter.ToInt16(b, 0))
-                            Case 4 : Return CLng(BitConverter.ToInt32(b, 0))
-                            Case Else : Return BitConverter.ToInt64(b, 0)
-                        End Select
-                    Case TypBitN : Return CLng(If(b(0) <> 0, 1, 0))
-                    Case TypFltN
-                        If len = 4 Then Return CDbl(BitConverter.ToSingle(b, 0))
-                        Return BitConverter.ToDouble(b, 0)
-                    Case TypMoneyN
-                        If len = 4 Then Return BitConverter.ToInt32(b, 0) / 10000.0R
-                        Dim hi = CLng(BitConverter.ToInt32(b, 0))
-                        Dim lo = CLng(BitConverter.ToUInt32(b, 4))
-                        Return ((hi << 32) Or lo) / 10000.0R
-                    Case TypDateTimN
-                        If len = 4 Then
-                            Return FormatDateTime(BaseDate.AddDays(BitConverter.ToUInt16(b, 0)).AddMinutes(BitConverter.ToUInt16(b, 2)))
-                        End If
-                        Return FormatDateTime(DateTimeFromTds(BitConverter.ToInt32(b, 0), BitConverter.ToUInt32(b, 4)))
-                    Case TypGuid
-                        Return New Guid(b).ToString()
-                End Select
-                Return Nothing
-            Case TypDecimalN, TypNumericN
+            Case TypIntN, TypDateTimN
                 r.ReadByte() ' max len
-                r.ReadByte() ' precision
-                Dim scale = r.ReadByte()
                 Dim len = r.ReadByte()
                 If len = 0 Then Return Nothing
                 Dim b = r.ReadBytes(len)
-                Dim positive = b(0) = 1
-                Dim mag As New System.Numerics.BigInteger(b.Skip(1).Concat(New Byte() {0}).ToArray())
-                Dim d = CDbl(mag) / Math.Pow(10, scale)
-                Return If(positive, d, -d)
-            Case TypDateN
-                Dim len = r.ReadByte()
-                If len = 0 Then Return Nothing
-                Dim b = r.ReadBytes(3)
-                Dim days = b(0) Or (CInt(b(1)) << 8) Or (CInt(b(2)) << 16)
-                Return FormatDateTime(New DateTime(1, 1, 1).AddDays(days))
-            Case TypTimeN, TypDateTime2N, TypDateTimeOffsetN
-                Dim scale = r.ReadByte()
-                Dim len = r.ReadByte()
-                If len = 0 Then Return Nothing
-                Dim b = r.ReadBytes(len)
-                Dim timeLen = If(scale <= 2, 3, If(scale <= 4, 4, 5))
-                Dim units As Long = 0
-                For k = timeLen - 1 To 0 Step -1
-                    units = (units << 8) Or b(k)
-                Next
-                Dim time = TimeSpan.FromTicks(units * CLng(Math.Pow(10, 7 - scale)))
-                If type = TypTimeN Then Return time.ToString("hh\:mm\:ss\.fff", CultureInfo.InvariantCulture)
-                Dim days = b(timeLen) Or (CInt(b(timeLen + 1)) << 8) Or (CInt(b(timeLen + 2)) << 16)
-                Return FormatDateTime(New DateTime(1, 1, 1).AddDays(days).Add(time))
-            Case TypBigVarChar, TypBigChar, TypNVarChar, TypNChar, TypBigVarBin, TypBigBinary
+                If type = TypDateTimN Then Return FormatDateTime(DateTimeFromTds(BitConverter.ToInt32(b, 0), BitConverter.ToUInt32(b, 4)))
+                Return CLng(BitConverter.ToInt32(b, 0))
+            Case TypBigVarChar, TypBigChar, TypNVarChar
                 Dim maxLen = r.ReadUInt16()
-                Dim isChar = type = TypBigVarChar OrElse type = TypBigChar OrElse type = TypNVarChar OrElse type = TypNChar
-                If isChar Then r.ReadBytes(5) ' collation
+                r.ReadBytes(5) ' collation
                 Dim data As Byte()
                 If maxLen = &HFFFF Then
                     data = ReadPlp(r)
@@ -583,22 +421,8 @@ Public Class TdsSession
                     data = r.ReadBytes(len)
                 End If
                 If data Is Nothing Then Return Nothing
-                Select Case type
-                    Case TypNVarChar, TypNChar : Return Encoding.Unicode.GetString(data)
-                    Case TypBigVarChar, TypBigChar : Return Ansi.GetString(data)
-                    Case Else : Return data
-                End Select
-            Case TypText, TypNText, TypImage
-                r.ReadInt32() ' max len
-                If type <> TypImage Then r.ReadBytes(5)
-                Dim len = r.ReadInt32()
-                If len = -1 Then Return Nothing
-                Dim data = r.ReadBytes(len)
-                Select Case type
-                    Case TypNText : Return Encoding.Unicode.GetString(data)
-                    Case TypText : Return Ansi.GetString(data)
-                    Case Else : Return data
-                End Select
+                If type = TypNVarChar Then Return Encoding.Unicode.GetString(data)
+                Return Ansi.GetString(data)
             Case Else
                 Throw New NotSupportedException("parameter type 0x" & type.ToString("X2", CultureInfo.InvariantCulture))
         End Select
