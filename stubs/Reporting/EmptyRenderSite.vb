@@ -20,11 +20,8 @@ Namespace PerpetuumSoft.Reporting.Components
         ''' <summary>A problem that does not stop preparing, e.g. a field the rows lack.</summary>
         Public Event ShowError(ByVal sender As Object, ByVal e As ErrorEventArgs)
 
-        Private ReadOnly _Slot As ReportSlot
-
         ''' <param name="slot">The slot this site is made for.</param>
         Public Sub New(ByVal slot As ReportSlot)
-            _Slot = slot
         End Sub
 
         Friend Sub OnHandleException(ByVal e As ErrorEventArgs)

@@ -9,7 +9,6 @@ Namespace PerpetuumSoft.Reporting.View
         Private ReadOnly _PageFont As New Font(FontFamily.GenericMonospace, 9.0!)
 
         Public Sub New(ByVal source As PerpetuumSoft.Reporting.Components.IReportSource)
-            If source Is Nothing Then Throw New ArgumentNullException("source")
             Text = source.ReportName
             ClientSize = New Size(800, 600)
 

@@ -11,15 +11,11 @@ Namespace PerpetuumSoft.Reporting.Components
         Private _DataSources As New ObjectPointerCollection(New String() {}, New Object() {})
         Private ReadOnly _Reports As New ReportSlotCollection(Me)
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal container As IContainer)
-            Me.New()
-            If container IsNot Nothing Then container.Add(Me)
+            container.Add(Me)
         End Sub
 
-        ''' <summary>The named data sources; Nothing counts as none.</summary>
+        ''' <summary>The named data sources.</summary>
         Public Property DataSources As ObjectPointerCollection
             Get
                 Return _DataSources
@@ -50,11 +46,6 @@ Namespace PerpetuumSoft.Reporting.Components
         Private ReadOnly _Objects As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
 
         Public Sub New(ByVal names As String(), ByVal objects As Object())
-            If names Is Nothing Then Throw New ArgumentNullException("names")
-            If objects Is Nothing Then Throw New ArgumentNullException("objects")
-            If names.Length <> objects.Length Then
-                Throw New ArgumentException("There must be one object for each name.", "objects")
-            End If
             For i As Integer = 0 To names.Length - 1
                 _Objects(names(i)) = objects(i)
             Next
@@ -62,7 +53,7 @@ Namespace PerpetuumSoft.Reporting.Components
 
         ''' <summary>Finds the object registered under a name; False when there is none.</summary>
         Friend Function TryGetObject(ByVal name As String, ByRef value As Object) As Boolean
-            Return name IsNot Nothing AndAlso _Objects.TryGetValue(name, value)
+            Return _Objects.TryGetValue(name, value)
         End Function
 
     End Class
@@ -78,35 +69,14 @@ Namespace PerpetuumSoft.Reporting.Components
         End Sub
 
         Public Sub AddRange(ByVal slots As ReportSlot())
-            If slots Is Nothing Then Throw New ArgumentNullException("slots")
             For Each slot As ReportSlot In slots
                 Add(slot)
             Next
         End Sub
 
         Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As ReportSlot)
-            If item Is Nothing Then Throw New ArgumentNullException("item")
             MyBase.InsertItem(index, item)
             item.ReportManager = _Manager
-        End Sub
-
-        Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As ReportSlot)
-            If item Is Nothing Then Throw New ArgumentNullException("item")
-            Me(index).ReportManager = Nothing
-            MyBase.SetItem(index, item)
-            item.ReportManager = _Manager
-        End Sub
-
-        Protected Overrides Sub RemoveItem(ByVal index As Integer)
-            Me(index).ReportManager = Nothing
-            MyBase.RemoveItem(index)
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            For Each slot As ReportSlot In Me
-                slot.ReportManager = Nothing
-            Next
-            MyBase.ClearItems()
         End Sub
 
     End Class

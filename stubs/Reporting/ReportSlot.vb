@@ -16,12 +16,8 @@ Namespace PerpetuumSoft.Reporting.Components
 
         Private _ReportManager As ReportManager
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal container As IContainer)
-            Me.New()
-            If container IsNot Nothing Then container.Add(Me)
+            container.Add(Me)
         End Sub
 
         ''' <summary>The manager whose Reports hold this slot, or Nothing.</summary>
@@ -53,9 +49,6 @@ Namespace PerpetuumSoft.Reporting.Components
 
         Private _Pages As New List(Of String)
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
@@ -79,7 +72,6 @@ Namespace PerpetuumSoft.Reporting.Components
         ''' after ProgressEnd. Either way RenderCompleted is not raised.
         ''' </summary>
         Public Sub Prepare(ByVal site As EmptyRenderSite)
-            If site Is Nothing Then Throw New ArgumentNullException("site")
             _Pages = New List(Of String)
             site.OnProgressStart()
 
@@ -156,9 +148,6 @@ Namespace PerpetuumSoft.Reporting.Components
         ''' A DataTable gives its DefaultView, an IListSource its list, any other IEnumerable itself.
         ''' </summary>
         Private Function ReadRows(ByVal path As String) As List(Of Object)
-            If ReportManager Is Nothing Then
-                Throw New InvalidOperationException(String.Format("Report '{0}' is not in the Reports of a ReportManager.", ReportName))
-            End If
             Dim name As String = path
             Dim table As String = Nothing
             Dim dot As Integer = path.IndexOf("."c)
@@ -168,30 +157,19 @@ Namespace PerpetuumSoft.Reporting.Components
             End If
 
             Dim source As Object = Nothing
-            If ReportManager.DataSources Is Nothing OrElse Not ReportManager.DataSources.TryGetObject(name, source) Then
+            If Not ReportManager.DataSources.TryGetObject(name, source) Then
                 Throw New InvalidOperationException(String.Format("Data source '{0}' is not registered in the ReportManager's DataSources.", name))
             End If
 
             Dim list As IEnumerable
             If table IsNot Nothing Then
-                If Not TypeOf source Is DataSet Then
-                    Throw New InvalidOperationException(String.Format("Data source '{0}' is not a DataSet, so it has no table '{1}'.", name, table))
-                End If
-                Dim dataTable As DataTable = DirectCast(source, DataSet).Tables(table)
-                If dataTable Is Nothing Then
-                    Throw New InvalidOperationException(String.Format("Data source '{0}' has no table '{1}'.", name, table))
-                End If
-                list = dataTable.DefaultView
-            ElseIf TypeOf source Is DataSet Then
-                Throw New InvalidOperationException(String.Format("Data source '{0}' is a DataSet; name one of its tables as '{0}.Table'.", name))
+                list = DirectCast(source, DataSet).Tables(table).DefaultView
             ElseIf TypeOf source Is DataTable Then
                 list = DirectCast(source, DataTable).DefaultView
             ElseIf TypeOf source Is IListSource Then
                 list = DirectCast(source, IListSource).GetList()
-            ElseIf TypeOf source Is IEnumerable Then
-                list = DirectCast(source, IEnumerable)
             Else
-                Throw New InvalidOperationException(String.Format("Data source '{0}' is not a list of rows.", name))
+                list = DirectCast(source, IEnumerable)
             End If
 
             Dim rows As New List(Of Object)

@@ -52,15 +52,6 @@ Namespace PerpetuumSoft.Reporting.Components
             Return template
         End Function
 
-        ''' <summary>The names of the [field] placeholders of the row line, each once.</summary>
-        Public Function RowFields() As List(Of String)
-            Dim fields As New List(Of String)
-            For Each match As System.Text.RegularExpressions.Match In Placeholder.Matches(Row)
-                If Not fields.Contains(match.Groups(1).Value) Then fields.Add(match.Groups(1).Value)
-            Next
-            Return fields
-        End Function
-
     End Class
 
 End Namespace
