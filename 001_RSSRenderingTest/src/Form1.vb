@@ -49,6 +49,7 @@ Public Class Form1
             Me.InlineReportSlot1.Prepare(Me._RenderSite)
         Else
             'No data exists alert the user
+            Me.WaitWindow1.HideWaitWindow()
             DisplayMessage("No Data", "There is no data to report.")
         End If
 
@@ -79,6 +80,7 @@ Public Class Form1
             Me.InlineReportSlot2.Prepare(_RenderSite)
         Else
             'No data exists alert the user
+            Me.WaitWindow1.HideWaitWindow()
             DisplayMessage("No Data", "There is no data to report.")
         End If
     End Sub
@@ -92,7 +94,8 @@ Public Class Form1
             .MessageSound = MessagingSounds.Critical
             .MessageIcon = MessagingIcon.Critical
             .MessageFunctionality = MessageFunction.OK
-            .Text = "Exception: " & e.Exception.Message & vbCrLf & " Inner Exception: " & e.Exception.InnerException.Message
+            .Text = "Exception: " & e.Exception.Message
+            If e.Exception.InnerException IsNot Nothing Then .Text &= vbCrLf & " Inner Exception: " & e.Exception.InnerException.Message
         End With
         MessageForm.ShowMessage(_MessageItem)
 

@@ -29,6 +29,11 @@ Public Module FormRun
     End Sub
 
     Public Function Click(ByVal button As Func(Of Global.RSSRenderingTest.Form1, Button), Optional ByVal prepare As Action(Of Global.RSSRenderingTest.Form1) = Nothing) As List(Of ModalWindow)
+        Return Run(Sub(form) button(form).PerformClick(), prepare)
+    End Function
+
+    ''' <summary>Shows Form1, runs act on it, and returns the modal windows that opened meanwhile.</summary>
+    Public Function Run(ByVal act As Action(Of Global.RSSRenderingTest.Form1), Optional ByVal prepare As Action(Of Global.RSSRenderingTest.Form1) = Nothing) As List(Of ModalWindow)
         Dim seen As New List(Of ModalWindow)
         OnUiThread(Sub()
                        Using form As New Global.RSSRenderingTest.Form1, timer As New Timer With {.Interval = 50}
@@ -36,7 +41,7 @@ Public Module FormRun
                            form.Show()
                            AddHandler timer.Tick, Sub() CloseModals(form, seen)
                            timer.Start()
-                           button(form).PerformClick()
+                           act(form)
                        End Using
                    End Sub)
         Return seen

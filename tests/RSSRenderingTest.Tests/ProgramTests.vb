@@ -37,11 +37,14 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub EmptyTableGivesNoDataAndNoPreview()
+    Public Sub EmptyTableGivesNoDataAndNoPreviewAndHidesTheWaitWindow()
         Customers.Reset(0)
-        Dim seen As List(Of ModalWindow) = FormRun.Click(Function(f) f.btnReportDataset)
-        Assert.Equal({"No Data"}, seen.Select(Function(w) w.Title))
-        Assert.StartsWith("There is no data to report.", seen(0).Text)
+        For Each button As Func(Of Global.RSSRenderingTest.Form1, Button) In {Function(f As Global.RSSRenderingTest.Form1) f.btnReportBBS, Function(f As Global.RSSRenderingTest.Form1) f.btnReportDataset}
+            Dim seen As List(Of ModalWindow) = FormRun.Click(button)
+            Assert.Equal({"No Data"}, seen.Select(Function(w) w.Title))
+            Assert.StartsWith("There is no data to report.", seen(0).Text)
+            Assert.Null(seen(0).WaitWindowText)
+        Next
     End Sub
 
     <Fact>
@@ -51,6 +54,17 @@ Public Class ProgramTests
             Sub(f) f.InlineReportSlot1.DocumentStream = Templates.WithoutRecordCount(f.InlineReportSlot1.DocumentStream))
         Assert.Equal({"Records", "Rendering Error"}, seen.Select(Function(w) w.Title))
         Assert.Contains(vbCrLf & " Inner Exception: Object reference not set to an instance of an object", seen(1).Text)
+    End Sub
+
+    <Fact>
+    Public Sub RenderingErrorWithoutInnerExceptionIsShownAndHandled()
+        Dim args As New PerpetuumSoft.Reporting.Components.ErrorEventArgs(New InvalidOperationException("The template is broken."))
+        Dim handler As Reflection.MethodInfo = GetType(Global.RSSRenderingTest.Form1).GetMethod("RenderSite_HandleException", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim seen As List(Of ModalWindow) = FormRun.Run(Sub(f) handler.Invoke(f, {f, args}))
+        Assert.Equal({"Rendering Error"}, seen.Select(Function(w) w.Title))
+        Assert.StartsWith("Exception: The template is broken.", seen(0).Text)
+        Assert.DoesNotContain("Inner Exception", seen(0).Text)
+        Assert.True(args.Handled)
     End Sub
 
     <Fact>
