@@ -213,7 +213,7 @@ Namespace PerpetuumSoft.Reporting.Components
         Default Public ReadOnly Property Item(ByVal name As String) As ReportParameter
             Get
                 Dim parameter As ReportParameter = Nothing
-                If name IsNot Nothing Then _Parameters.TryGetValue(name, parameter)
+                _Parameters.TryGetValue(name, parameter)
                 Return parameter
             End Get
         End Property

@@ -8,8 +8,8 @@ Public Class ModalWindow
 End Class
 
 ''' <summary>
-''' Runs Form1 on a UI thread of its own, clicks one of its buttons, and reads and closes each modal
-''' window (message boxes, preview) from a timer on that thread.
+''' Runs Form1 on a UI thread of its own, clicks one of its buttons (or calls one of its handlers),
+''' and reads and closes each modal window (message boxes, preview) from a timer on that thread.
 ''' </summary>
 Public Module FormRun
 
