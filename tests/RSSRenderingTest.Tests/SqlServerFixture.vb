@@ -19,8 +19,8 @@ Public Class SqlServerFixture
         Dim config As String = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory).Parent.Name
         Dim server As String = Path.Combine(RepoRoot, "stubs", "SqlServer", "bin", config, "net10.0", "SqlServer.dll")
         Dim args As String = String.Format("""{0}"" {1} ""{2}"" ""{3}"" ""{4}""", server, port, _DataFolder,
-                                           Path.Combine(RepoRoot, "001_RSSRenderingTest", "src", "StrataFrameSample.sql"),
-                                           Path.Combine(RepoRoot, "003_RSSRenderingTest", "src", "RSSRenderingDB.sql"))
+                                           Path.Combine(RepoRoot, "RSSRenderingTest", "StrataFrameSample.sql"),
+                                           Path.Combine(RepoRoot, "RSSRenderingTest", "RSSRenderingDB.sql"))
         _Server = Process.Start(New ProcessStartInfo("dotnet", args) With {.UseShellExecute = False})
         WaitForPort(port)
 
